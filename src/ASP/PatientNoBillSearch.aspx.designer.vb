@@ -17,7 +17,6 @@ Namespace ASP
             MyBase.New()
             Me.AppRelativeVirtualPath = "~/Billing/PatientNoBillSearch.aspx"
             If Not __initialized Then
-                __stringResource = Me.ReadStringResource()
                 Dim dependencies(1) As String
                 dependencies(0) = "~/Billing/PatientNoBillSearch.aspx"
                 dependencies(1) = "~/Billing/PatientNoBillSearch.aspx.vb"
@@ -111,11 +110,11 @@ Namespace ASP
             parameterContainer.Controls(1).RenderControl(__w)
             parameterContainer.Controls(2).RenderControl(__w)
             parameterContainer.Controls(3).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 0, 349, True)
+            __w.Write(vbCrLf & "    ")
             parameterContainer.Controls(4).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 349, 366, True)
+            __w.Write(vbCrLf & "    ")
             parameterContainer.Controls(5).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 715, 3082, True)
+            __w.Write(vbCrLf & "    <script src=""../js/PopupJs.js"" type=""text/javascript""></script>" & vbCrLf & "    <script src=""../js/DateTimePicker.js"" type=""text/javascript""></script>" & vbCrLf & vbCrLf & "    <script type=""text/javascript"">" & vbCrLf & "        $(document).ready(function () {" & vbCrLf & "            $('body').on('click', '#BtnShow', '', function (e) {" & vbCrLf & "                var bmcslno = $(this).parent('tr').find('input[id*=hdfbmcslno]').val();" & vbCrLf & "                if ('")
             __w.Write(HttpUtility.JavaScriptStringEncode(Request("Cmodule")))
             __w.Write("' == ""NS"") {" & vbCrLf & "                        window.parent.$(""#CallingPageDiv"").attr('src', ""../Billing/Billing.aspx?Cmodule=NS&Pt_No="" + '")
             __w.Write(HttpUtility.JavaScriptStringEncode(Request("pt_no")))
@@ -177,7 +176,7 @@ Namespace ASP
             __w.Write(HttpUtility.JavaScriptStringEncode(Request("B2BCustomer")))
             __w.Write("');" & vbCrLf & "                    }" & vbCrLf & "                    else {" & vbCrLf & "                        window.parent.$(""#CallingPageDiv"").attr('src', ""../Billing/Billing.aspx?bmcslno="" + bmcslno + ""&DirectPrint="" + '")
             __w.Write(HttpUtility.JavaScriptStringEncode(Request("DirectPrint")))
-            __w.Write("');" & vbCrLf & "                    }" & vbCrLf & "                }" & vbCrLf & "            });" & vbCrLf & vbCrLf & "            $('body').on('click', '.btnClass', '', function (e) {" & vbCrLf & "                var bmcslno = $(this).parent('tr').find('input[id*=hdfbmcslno]').val();" & vbCrLf & "                if ('")
+            __w.Write("');" & vbCrLf & "                    }" & vbCrLf & "            });" & vbCrLf & vbCrLf & "            $('body').on('click', '.btnClass', '', function (e) {" & vbCrLf & "                var bmcslno = $(this).parent('tr').find('input[id*=hdfbmcslno]').val();" & vbCrLf & "                if ('")
             __w.Write(HttpUtility.JavaScriptStringEncode(Request("Cmodule")))
             __w.Write("' == ""NS"") {" & vbCrLf & "                    window.parent.$('#DivMainPage').show();" & vbCrLf & "                    window.parent.$('#DivMainPage').attr('src', ""../Billing/Billing.aspx?Cmodule=NS&Prod=R&bmcslno="" + bmcslno + ""&DirectPrint="" + '")
             __w.Write(HttpUtility.JavaScriptStringEncode(Request("DirectPrint")))
@@ -227,9 +226,9 @@ Namespace ASP
             __w.Write(HttpUtility.JavaScriptStringEncode(Request("DirectPrint")))
             __w.Write("');" & vbCrLf & "                }" & vbCrLf & "                else {" & vbCrLf & "                    window.parent.$(""#CallingPageDiv"").attr('src', ""../Billing/Billing.aspx?Prod=R&bmcslno="" + bmcslno + ""&DirectPrint="" + '")
             __w.Write(HttpUtility.JavaScriptStringEncode(Request("DirectPrint")))
-            Me.WriteUTF8ResourceString(__w, 3797, 1163, True)
+            __w.Write("');" & vbCrLf & "                    if ('")
             __w.Write(HttpUtility.JavaScriptStringEncode(Request("Cmodule")))
-            Me.WriteUTF8ResourceString(__w, 4960, 263, True)
+            __w.Write("' == ""NS"" || '")
             __w.Write(HttpUtility.JavaScriptStringEncode(Request("module")))
             __w.Write("' == ""NS"") {" & vbCrLf & "                    window.parent.$(""#CallingPageDiv"").attr('src', ""../Billing/Billing.aspx?module="" + '")
             __w.Write(HttpUtility.JavaScriptStringEncode(Request("module")))
@@ -277,7 +276,7 @@ Namespace ASP
             __w.Write(HttpUtility.JavaScriptStringEncode(Request("module")))
             __w.Write("' == ""CA"") {" & vbCrLf & "                    window.parent.$(""#CallingPageDiv"").attr('src', ""../Billing/Billing.aspx?module=CA"");" & vbCrLf & "                }" & vbCrLf & "                else if ('")
             __w.Write(HttpUtility.JavaScriptStringEncode(Request("module")))
-            Me.WriteUTF8ResourceString(__w, 5223, 3203, True)
+            __w.Write("' == """") {" & vbCrLf & "                        window.parent.$(""#CallingPageDiv"").attr('src', 'about:blank');" & vbCrLf & "                    }" & vbCrLf & "                }" & vbCrLf & "            });" & vbCrLf & vbCrLf & "        });" & vbCrLf & "    </script>" & vbCrLf & "    <script type=""text/javascript"">" & vbCrLf & "        function pageLoad(sender, args) {" & vbCrLf & "            $(document).ready(function () {" & vbCrLf & "                $(""#txtFrom"").datepick({" & vbCrLf & "                    onSelect: customRange, showTrigger: '#calImg'" & vbCrLf & "                });" & vbCrLf & "                $(""#txtTo"").datepick({" & vbCrLf & "                    onSelect: customRange, showTrigger: '#calImg'" & vbCrLf & "                });" & vbCrLf & "            });" & vbCrLf & "            function customRange(dates) {" & vbCrLf & "                if (this.id == 'txtFrom') {" & vbCrLf & "                    $('#txtTo').datepick('option', 'minDate', dates || null);" & vbCrLf & "                }" & vbCrLf & "                else {" & vbCrLf & "                    $('#txtFrom').datepick('option', 'maxDate', dates || null);" & vbCrLf & "                }" & vbCrLf & "            }" & vbCrLf & "        }" & vbCrLf & vbCrLf & "        $(document).ready(function () {" & vbCrLf & "            $('.AspDateTime').datepick();" & vbCrLf & "        });" & vbCrLf & vbCrLf & "    </script>" & vbCrLf)
         End Sub
 
         <DebuggerNonUserCode()>
@@ -1131,7 +1130,7 @@ Namespace ASP
         <DebuggerNonUserCode()>
         Private Sub __BuildControl__control72(ByVal __ctrl As Control)
             Dim __parser As IParserAccessor = __ctrl
-            __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(8426, 299, True))
+            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                        <input type=""button"" id=""BtnReprint"" style=""cursor: pointer;"" value=""View Bill""" & vbCrLf & "                                            class=""btn btn-primary btn1 btnSmall"" />" & vbCrLf & "                                    "))
         End Sub
 
         <DebuggerNonUserCode()>
@@ -1238,7 +1237,7 @@ Namespace ASP
             __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "            "))
             Dim amountHidden As HtmlInputHidden = __BuildControlhidAmount()
             __parser.AddParsedSubObject(amountHidden)
-            __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(8725, 1177, True))
+            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "            <table id=""Table1"" cellpadding=""4"" cellspacing=""4"" style=""width: 100%;"">" & vbCrLf & "                <tr>" & vbCrLf & "                    <td width=""18%"">" & vbCrLf & "                        "))
             Dim fromBox As TextBox = __BuildControltxtFrom()
             __parser.AddParsedSubObject(fromBox)
             __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                                    &nbsp&nbsp To" & vbCrLf & "                                                    "))
@@ -1286,10 +1285,10 @@ Namespace ASP
             __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                                    "))
             Dim clearButton As Button = __BuildControlbtnClear()
             __parser.AddParsedSubObject(clearButton)
-            __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(9902, 945, True))
+            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                    </td>" & vbCrLf & "                </tr>" & vbCrLf & "                <tr>" & vbCrLf & "                    <td>" & vbCrLf & "                        "))
             Dim searchGrid As GridView = __BuildControlrptBillSearch()
             __parser.AddParsedSubObject(searchGrid)
-            __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(10847, 1253, True))
+            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                    </td>" & vbCrLf & "                </tr>" & vbCrLf & "                <tr>" & vbCrLf & "                    <td style=""display: none;"">" & vbCrLf & "                        <input type=""button"" id=""BtnExit"" class=""btn btn-primary btn1"" value=""Exit""" & vbCrLf & "                            title=""Exit"" style=""float: right;"" />" & vbCrLf & "                    </td>" & vbCrLf & "                </tr>" & vbCrLf & "            </table>" & vbCrLf & "        "))
         End Sub
 
         <DebuggerNonUserCode()>
@@ -1336,7 +1335,6 @@ Namespace ASP
         <DebuggerNonUserCode()>
         Protected Overrides Sub FrameworkInitialize()
             MyBase.FrameworkInitialize()
-            Me.SetStringResourcePointer(__stringResource, 0)
             Me.__BuildControlTree(Me)
             Me.AddWrappedFileDependencies(__fileDependencies)
             Me.Request.ValidateInput()

@@ -67,7 +67,7 @@
                 }
                 else {
                     window.parent.$("#CallingPageDiv").attr('src', "../Billing/Billing.aspx?Prod=R&bmcslno=" + bmcslno + "&DirectPrint=" + '<%=HttpUtility.JavaScriptStringEncode(Request("DirectPrint"))%>');
-                    if ('<%=HttpUtility.JavaScriptStringEncode(Request("Cmodule"))%>' == "NS") {
+                    if ('<%=HttpUtility.JavaScriptStringEncode(Request("Cmodule"))%>' == "NS" || '<%=HttpUtility.JavaScriptStringEncode(Request("module"))%>' == "NS") {
                         window.parent.$("#CallingPageDiv").attr('src', "../Billing/Billing.aspx?module=" + '<%=HttpUtility.JavaScriptStringEncode(Request("module"))%>' + "&mode=" + '<%=HttpUtility.JavaScriptStringEncode(Request("mode"))%>' + "&ptno=" + '<%=HttpUtility.JavaScriptStringEncode(Request("pt_no"))%>' + "&ptype=" + 'NS' + "&OutletCode=" + '<%=HttpUtility.JavaScriptStringEncode(Request("OutletCode"))%>' + "&CounterCode=" + '<%=HttpUtility.JavaScriptStringEncode(Request("CounterCode"))%>' + "&visitslno=" + '<%=HttpUtility.JavaScriptStringEncode(Request("visitslno"))%>' + "&doccode=" + '<%=HttpUtility.JavaScriptStringEncode(Request("doccode"))%>' + "&docname=" + '<%=HttpUtility.JavaScriptStringEncode(Request("docname"))%>' + "&visitdate=" + '<%=HttpUtility.JavaScriptStringEncode(Request("visitdate"))%>');
                     }
                     else if ('<%=HttpUtility.JavaScriptStringEncode(Request("module"))%>' == "RD") {

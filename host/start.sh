@@ -1,0 +1,36 @@
+#!/usr/bin/env bash
+# Installs what the machine lacks, starts PostgreSQL with the schema loaded, builds the site and serves it
+# at http://127.0.0.1:8080/ through fastcgi-mono-server4 behind nginx, each on 127.0.0.1 only.
+set -euo pipefail
+root=$(cd "$(dirname "$0")/.." && pwd)
+cd "$root"
+missing=""
+for tool in fastcgi-mono-server4 nginx pg_ctlcluster npm curl; do
+    command -v "$tool" >/dev/null || missing=yes
+done
+if [ -n "$missing" ]; then
+    apt-get update
+    DEBIAN_FRONTEND=noninteractive apt-get install -y mono-fastcgi-server4 mono-devel nginx-light postgresql npm curl
+fi
+npm ci --no-audit --no-fund
+cp node_modules/jquery/dist/jquery.min.js src/js/
+
+pg_ctlcluster 15 main status >/dev/null || pg_ctlcluster 15 main start -- -o "-c listen_addresses=127.0.0.1"
+runuser -u postgres -- psql -tAc "select 1 from pg_roles where rolname = 'billing'" | grep -q 1 ||
+    runuser -u postgres -- psql -qc "create role billing login password 'billing'"
+runuser -u postgres -- psql -tAc "select 1 from pg_database where datname = 'billing'" | grep -q 1 ||
+    runuser -u postgres -- createdb -O billing billing
+PGPASSWORD=billing psql -h 127.0.0.1 -U billing -d billing -q -f src/App_Data/schema.sql
+
+dotnet build src/App.vbproj
+dotnet build stubs/Stubs.vbproj
+
+bash host/stop.sh --site
+nohup fastcgi-mono-server4 /applications=/:"$root/src" /socket=tcp:127.0.0.1:9000 >/tmp/billing-fastcgi.log 2>&1 &
+nginx -p "$root/" -c host/nginx.conf
+for attempt in $(seq 60); do
+    curl -sf -o /dev/null http://127.0.0.1:8080/Login.aspx && exit 0
+    sleep 1
+done
+echo "the site did not answer: see /tmp/billing-fastcgi.log" >&2
+exit 1

@@ -1,0 +1,5 @@
+Namespace Cylaza.Mediware.CAS.Core
+    Public Class HospitalDto
+        Public Property HospitalDecimal As Integer
+    End Class
+End Namespace

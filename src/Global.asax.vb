@@ -1,0 +1,5 @@
+Namespace ASP
+    Public Class global_asax
+        Inherits System.Web.HttpApplication
+    End Class
+End Namespace

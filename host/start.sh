@@ -13,6 +13,7 @@ if [ -n "$missing" ]; then
     DEBIAN_FRONTEND=noninteractive apt-get install -y mono-fastcgi-server4 mono-devel nginx-light postgresql npm curl
 fi
 npm ci --no-audit --no-fund
+mkdir -p src/js
 cp node_modules/jquery/dist/jquery.min.js src/js/
 
 pg_ctlcluster 15 main status >/dev/null || pg_ctlcluster 15 main start -- -o "-c listen_addresses=127.0.0.1"

@@ -5,16 +5,19 @@ set -euo pipefail
 root=$(cd "$(dirname "$0")/.." && pwd)
 cd "$root"
 missing=""
-for tool in fastcgi-mono-server4 nginx pg_ctlcluster npm curl; do
+for tool in fastcgi-mono-server4 nginx pg_ctlcluster npm curl chromium chromedriver; do
     command -v "$tool" >/dev/null || missing=yes
 done
 if [ -n "$missing" ]; then
     apt-get update
-    DEBIAN_FRONTEND=noninteractive apt-get install -y mono-fastcgi-server4 mono-devel nginx-light postgresql npm curl
+    DEBIAN_FRONTEND=noninteractive apt-get install -y mono-fastcgi-server4 mono-devel nginx-light postgresql npm curl \
+        chromium chromium-driver
 fi
 npm ci --no-audit --no-fund
 mkdir -p src/js
 cp node_modules/jquery/dist/jquery.min.js src/js/
+datepick=node_modules/kbw-datepick/dist/js
+{ cat $datepick/jquery.plugin.js; echo; sed '1s/^\xEF\xBB\xBF//' $datepick/jquery.datepick.js; } >src/js/DateTimePicker.js
 
 pg_ctlcluster 15 main status >/dev/null || pg_ctlcluster 15 main start -- -o "-c listen_addresses=127.0.0.1"
 runuser -u postgres -- psql -tAc "select 1 from pg_roles where rolname = 'billing'" | grep -q 1 ||

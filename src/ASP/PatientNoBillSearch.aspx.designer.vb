@@ -114,7 +114,7 @@ Namespace ASP
             parameterContainer.Controls(4).RenderControl(__w)
             __w.Write(vbCrLf & "    ")
             parameterContainer.Controls(5).RenderControl(__w)
-            __w.Write(vbCrLf & "    <script src=""../js/PopupJs.js"" type=""text/javascript""></script>" & vbCrLf & "    <script src=""../js/DateTimePicker.js"" type=""text/javascript""></script>" & vbCrLf & vbCrLf & "    <script type=""text/javascript"">" & vbCrLf & "        $(document).ready(function () {" & vbCrLf & "            $('body').on('click', '#BtnShow', '', function (e) {" & vbCrLf & "                var bmcslno = $(this).parent('tr').find('input[id*=hdfbmcslno]').val();" & vbCrLf & "                if ('")
+            __w.Write(vbCrLf & "    <script src=""../js/jquery.min.js"" type=""text/javascript""></script>" & vbCrLf & "    <script src=""../js/PopupJs.js"" type=""text/javascript""></script>" & vbCrLf & "    <script src=""../js/DateTimePicker.js"" type=""text/javascript""></script>" & vbCrLf & vbCrLf & "    <script type=""text/javascript"">" & vbCrLf & "        $(document).ready(function () {" & vbCrLf & "            $('body').on('click', '#BtnShow', '', function (e) {" & vbCrLf & "                var bmcslno = $(this).parent('tr').find('input[id*=hdfbmcslno]').val();" & vbCrLf & "                if ('")
             __w.Write(HttpUtility.JavaScriptStringEncode(Request("Cmodule")))
             __w.Write("' == ""NS"") {" & vbCrLf & "                        window.parent.$(""#CallingPageDiv"").attr('src', ""../Billing/Billing.aspx?Cmodule=NS&Pt_No="" + '")
             __w.Write(HttpUtility.JavaScriptStringEncode(Request("pt_no")))

@@ -9,6 +9,7 @@
     <link href="../css/EMRPatientRecord.css" rel="stylesheet" type="text/css" />
     <link href="../jqueryui/css/cupertino/jquery-ui-1.10.0.custom.css" rel="stylesheet" type="text/css" />
     <link href="../CSS/jquery-DT-pagination.css" rel="stylesheet" type="text/css" />
+    <script src="../js/jquery.min.js" type="text/javascript"></script>
     <script src="../js/PopupJs.js" type="text/javascript"></script>
     <script src="../js/DateTimePicker.js" type="text/javascript"></script>
 

@@ -5,13 +5,13 @@ set -euo pipefail
 root=$(cd "$(dirname "$0")/.." && pwd)
 cd "$root"
 missing=""
-for tool in fastcgi-mono-server4 nginx pg_ctlcluster npm curl chromium chromedriver; do
-    command -v "$tool" >/dev/null || missing=yes
+for pair in fastcgi-mono-server4:mono-fastcgi-server4 mono:mono-devel nginx:nginx-light pg_ctlcluster:postgresql \
+    npm:npm curl:curl chromium:chromium chromedriver:chromium-driver; do
+    command -v "${pair%%:*}" >/dev/null || missing="$missing ${pair#*:}"
 done
 if [ -n "$missing" ]; then
     apt-get update
-    DEBIAN_FRONTEND=noninteractive apt-get install -y mono-fastcgi-server4 mono-devel nginx-light postgresql npm curl \
-        chromium chromium-driver
+    DEBIAN_FRONTEND=noninteractive apt-get install -y $missing
 fi
 npm ci --no-audit --no-fund
 mkdir -p src/js
@@ -31,6 +31,7 @@ dotnet build stubs/Stubs.vbproj
 
 bash host/stop.sh --site
 nohup fastcgi-mono-server4 /applications=/:"$root/src" /socket=tcp:127.0.0.1:9000 >/tmp/billing-fastcgi.log 2>&1 &
+echo $! >/tmp/billing-fastcgi.pid
 nginx -p "$root/" -c host/nginx.conf
 for attempt in $(seq 60); do
     curl -sf -o /dev/null http://127.0.0.1:8080/Login.aspx && exit 0

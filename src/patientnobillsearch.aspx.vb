@@ -104,7 +104,7 @@ Public Class Billing_PatientNoBillSearch
 
             ElseIf Request("module") = "CA" Then
                 OuCode = Session("BlOuCode")
-                txtPatientNo.Value = Request("pt_no")
+                If Not IsPostBack Then txtPatientNo.Value = Request("pt_no")
             End If
 
 
@@ -164,8 +164,9 @@ Public Class Billing_PatientNoBillSearch
             End If
             Dim FromDate As DateTime
             If Not _genFun.ConvertToDate(txtFrom.Text, FromDate, "dd/MM/yyyy") Then
-
-                FromDate = FromDate
+                _genFun.RunScript(Me, "ShowError('Warning','Please select from date');", False)
+                txtFrom.Focus()
+                Exit Sub
             End If
             If txtTo.Text = "" Then
                 _genFun.RunScript(Me, "ShowError('Warning','Please select to date');", False)
@@ -244,6 +245,9 @@ Public Class Billing_PatientNoBillSearch
             End If
 
         Catch ex As Exception
+            rptBillSearch.DataSource = Nothing
+            rptBillSearch.DataBind()
+            _genFun.RunScript(Me, "ShowError('Error','Bills could not be loaded');", False)
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodInfo.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
 
@@ -284,9 +288,9 @@ Public Class Billing_PatientNoBillSearch
             txtFrom.Text = DateTime.Today.ToString("dd/MM/yyyy", CultureInfo.InvariantCulture)
             txtTo.Text = DateTime.Today.ToString("dd/MM/yyyy", CultureInfo.InvariantCulture)
             txtBillno.Value = ""
-            txtPatientNo.Value = ""
-            txtPatientName.Value = ""
-            ddlBill.SelectedValue = "A"
+            If Not txtPatientNo.Disabled Then txtPatientNo.Value = ""
+            If Not txtPatientName.Disabled Then txtPatientName.Value = ""
+            If ddlBill.Enabled Then ddlBill.SelectedValue = "A"
             GetData()
         Catch ex As Exception
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodInfo.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")

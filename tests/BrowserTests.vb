@@ -15,6 +15,12 @@ Public Class BrowserTests
             browser.Driver.SwitchTo().DefaultContent()
             Assert.StartsWith("../Billing/Billing.aspx?module=CA&Prod=R&bmcslno=B7&", browser.Driver.FindElement(By.Id("CallingPageDiv")).GetDomAttribute("src"))
         End Using
+        Execute("update MENUMAST set CMENU_MODULE = 'LR'")
+        Using browser As New Browser("?module=LR")
+            browser.Driver.FindElement(By.CssSelector("td.btnClass")).Click()
+            browser.Driver.SwitchTo().DefaultContent()
+            Assert.StartsWith("../Billing/Billing.aspx?module=LR&Prod=R&bmcslno=B7&", browser.Driver.FindElement(By.Id("CallingPageDiv")).GetDomAttribute("src"))
+        End Using
     End Sub
 
     <Fact>

@@ -188,7 +188,7 @@ Namespace ASP
             __w.Write(HttpUtility.JavaScriptStringEncode(Request("Cmodule")))
             __w.Write("' == ""LR"" || '")
             __w.Write(HttpUtility.JavaScriptStringEncode(Request("module")))
-            __w.Write("' == ""LR"") {" & vbCrLf & "                    window.parent.$(""#CallingPageDiv"").attr('src', ""../Billing/Billing.aspx?module=LR&Prod=R=R&bmcslno="" + bmcslno + ""&DirectPrint="" + '")
+            __w.Write("' == ""LR"") {" & vbCrLf & "                    window.parent.$(""#CallingPageDiv"").attr('src', ""../Billing/Billing.aspx?module=LR&Prod=R&bmcslno="" + bmcslno + ""&DirectPrint="" + '")
             __w.Write(HttpUtility.JavaScriptStringEncode(Request("DirectPrint")))
             __w.Write("');" & vbCrLf & "                }" & vbCrLf & "                else if ('")
             __w.Write(HttpUtility.JavaScriptStringEncode(Request("Cmodule")))

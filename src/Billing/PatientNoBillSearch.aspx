@@ -55,7 +55,7 @@
                     window.parent.$("#CallingPageDiv").attr('src', "../Billing/Billing.aspx?module=NS&Prod=R&bmcslno=" + bmcslno + "&DirectPrint=" + '<%=HttpUtility.JavaScriptStringEncode(Request("DirectPrint"))%>');
                 }
                 else if ('<%=HttpUtility.JavaScriptStringEncode(Request("Cmodule"))%>' == "LR" || '<%=HttpUtility.JavaScriptStringEncode(Request("module"))%>' == "LR") {
-                    window.parent.$("#CallingPageDiv").attr('src', "../Billing/Billing.aspx?module=LR&Prod=R=R&bmcslno=" + bmcslno + "&DirectPrint=" + '<%=HttpUtility.JavaScriptStringEncode(Request("DirectPrint"))%>');
+                    window.parent.$("#CallingPageDiv").attr('src', "../Billing/Billing.aspx?module=LR&Prod=R&bmcslno=" + bmcslno + "&DirectPrint=" + '<%=HttpUtility.JavaScriptStringEncode(Request("DirectPrint"))%>');
                 }
                 else if ('<%=HttpUtility.JavaScriptStringEncode(Request("Cmodule"))%>' == "RD" || '<%=HttpUtility.JavaScriptStringEncode(Request("module"))%>' == "RD") {
                     window.parent.$("#CallingPageDiv").attr('src', "../Billing/Billing.aspx?module=RD&Prod=R&bmcslno=" + bmcslno + "&DirectPrint=" + '<%=HttpUtility.JavaScriptStringEncode(Request("DirectPrint"))%>');

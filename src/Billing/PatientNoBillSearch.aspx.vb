@@ -41,7 +41,6 @@ Public Class Billing_PatientNoBillSearch
     Private _billing As New Cylaza.Mediware.CAS.Domain.BillingBLL
     Dim _dt As New DataTable
     Private _genFun As New GenFunction
-    Dim CallFrom As String = ""
     Dim OuCode As String = ""
     Dim decimalCount As Integer
 
@@ -59,7 +58,6 @@ Public Class Billing_PatientNoBillSearch
 
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
-            Dim _billing As New Cylaza.Mediware.CAS.Domain.BillingBLL
 
             Call _genFun.CheckSession()
 
@@ -67,12 +65,10 @@ Public Class Billing_PatientNoBillSearch
 
             OuCode = Session("OutletCode")
 
-            Dim HoDetails As New Cylaza.Mediware.CAS.Core.HospitalDto
-            Dim HoDetailsNew As New Cylaza.Mediware.CAS.Core.HospitalDto
             Dim _hoBll As New HospitalBLL
             Dim _hoCri As New Cylaza.Mediware.CAS.Core.Criteria
-            HoDetailsNew = _hoBll.Retrieve(_hoCri)(0)
-            Me.decimalCount = Convert.ToInt32(HoDetailsNew.HospitalDecimal)
+            Dim HoDetails As Cylaza.Mediware.CAS.Core.HospitalDto = _hoBll.Retrieve(_hoCri)(0)
+            Me.decimalCount = Convert.ToInt32(HoDetails.HospitalDecimal)
             hidDecimal.Value = IIf(Me.decimalCount = 0, 2, Me.decimalCount)
 
             If Request("Cmodule") = "NS" Or Request("module") = "NS" Or Request("Cmodule") = "RD" Or Request("module") = "RD" Then
@@ -121,9 +117,7 @@ Public Class Billing_PatientNoBillSearch
 
             Dim _MenuBLL As New Cylaza.Mediware.CAS.Domain.MenuBLL
 
-            Dim dsmenu As DataTable = New DataTable
-
-            dsmenu = _MenuBLL.GetUserMenuData(Session("HoCode"), Session("UserCode"), Session("UserName"), Request("module"), "S", "")
+            Dim dsmenu As DataTable = _MenuBLL.GetUserMenuData(Session("HoCode"), Session("UserCode"), Session("UserName"), Request("module"), "S", "")
             If (dsmenu.Rows.Count > 0) Then
                 For Each rowapprove As DataRow In dsmenu.Select("CMENU_UNIQUEID='ALLOW_BILL_REPRODUCE'")
                     If (IIf(IsDBNull(rowapprove("CMENU_UNIQUEID")) = True, "", rowapprove("CMENU_UNIQUEID")) = "ALLOW_BILL_REPRODUCE") Then
@@ -152,11 +146,7 @@ Public Class Billing_PatientNoBillSearch
     Public Sub GetData()
         Try
 
-            Dim _From As String = txtFrom.Text
-            Dim _To As String = txtTo.Text
             Dim _search As String = ""
-            Dim dt As DataTable = New DataTable
-            Dim _billing As New BillingBLL
             If txtFrom.Text = "" Then
                 _genFun.RunScript(Me, "ShowError('Warning','Please select from date');", False)
                 txtFrom.Focus()
@@ -257,14 +247,8 @@ Public Class Billing_PatientNoBillSearch
         Call GetData()
     End Sub
     Private Sub LoadRights()
-        Dim _MenuBLL As New Cylaza.Mediware.CAS.Domain.MenuBLL
-        Dim _dsmenu As DataTable = New DataTable
-        Dim _rfh As New UserRightsDto
-        Dim _user As New UserProfileBLL
-
         hidAmount.Value = "N"
-        Dim _amount As DataTable = New DataTable
-        _amount = (New MenuBLL).GetMenuFromUniqId("SHOW_AMOUNT_BILLSEARCH", "")
+        Dim _amount As DataTable = (New MenuBLL).GetMenuFromUniqId("SHOW_AMOUNT_BILLSEARCH", "")
         If _amount.Rows.Count > 0 Then
             Dim ds As DataTable = (New MenuBLL).GetUserMenuData(Session("HoCode"), Session("UserCode"), Session("UserName"), "BL", "S", "")
             If Not IsNothing(ds) AndAlso ds.Rows.Count > 0 Then

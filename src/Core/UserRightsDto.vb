@@ -1,4 +1,0 @@
-Namespace Cylaza.Mediware.CAS.Core
-    Public Class UserRightsDto
-    End Class
-End Namespace

@@ -1,4 +1,0 @@
-Namespace Cylaza.Mediware.CAS.Domain
-    Public Class UserProfileBLL
-    End Class
-End Namespace

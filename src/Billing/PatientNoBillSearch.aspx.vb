@@ -181,27 +181,27 @@ Public Class Billing_PatientNoBillSearch
                 _search = _search & "and BILLMAST.BMD_DATE between TO_DATE ('" + FromDate.ToString("dd/MM/yyyy", CultureInfo.InvariantCulture) + " 00:00:00',  'dd/MM/yyyy hh24:mi:ss')  And TO_DATE ('" + ToDate.ToString("dd/MM/yyyy", CultureInfo.InvariantCulture) + " 23:59:59',  'dd/MM/yyyy hh24:mi:ss')  "
             End If
 
-            If txtBillno.Value.ToString.Trim.Length > 0 And txtBillno.Value.ToString <> "0" Then
+            If txtBillno.Value.Trim.Length > 0 And txtBillno.Value <> "0" Then
 
-                Dim _bmnum As String = txtBillno.Value.Trim.ToString.PadLeft(6, "0")
+                Dim _bmnum As String = txtBillno.Value.Trim.PadLeft(6, "0")
                 txtBillno.Value = _bmnum
                 _search = _search & " and BILLMAST.BM_NO ='" & _bmnum.Replace("'", "''") & "'  "
             End If
 
-            If txtPatientNo.Value.ToString.Trim.Length > 0 And txtPatientNo.Value.ToString <> "" Then
+            If txtPatientNo.Value.Trim.Length > 0 And txtPatientNo.Value <> "" Then
 
                 _search = _search & " and BILLMAST.PT_NO ='" & txtPatientNo.Value.Replace("'", "''") & "'  "
             End If
 
-            If txtPatientName.Value.ToString.Trim.Length > 0 And txtPatientName.Value.ToString <> "" Then
+            If txtPatientName.Value.Trim.Length > 0 And txtPatientName.Value <> "" Then
 
                 _search = _search + " and (upper(PTC_PTNAME) LIKE '%" + txtPatientName.Value.Trim.ToUpper.Replace("'", "''") + "%' or upper(BILLMAST.PTC_NAME) LIKE '%" + txtPatientName.Value.Trim.ToUpper.Replace("'", "''") + "%' )"
             End If
 
             If ((ddlBill.SelectedValue.Trim = Nothing) = False) Then
-                If (ddlBill.SelectedValue.Trim.ToString.Trim.Length > 0 And ddlBill.SelectedValue.Trim.ToString <> "") And ddlBill.SelectedValue <> "A" Then
+                If (ddlBill.SelectedValue.Trim.Length > 0 And ddlBill.SelectedValue.Trim <> "") And ddlBill.SelectedValue <> "A" Then
 
-                    _search = _search & " and BILLMAST.BMC_CACR ='" & ddlBill.SelectedValue.ToString & "'  "
+                    _search = _search & " and BILLMAST.BMC_CACR ='" & ddlBill.SelectedValue & "'  "
                 End If
             End If
             If Val(txtAmount.Value.Trim) > 0 Then

@@ -9,7 +9,6 @@ Namespace ASP
         Inherits Global.Billing_PatientNoBillSearch
 
         Private Shared __initialized As Boolean
-        Private Shared __stringResource As Object
         Private Shared __fileDependencies As Object
 
         <DebuggerNonUserCode()>

@@ -147,13 +147,8 @@ Public Class Billing_PatientNoBillSearch
         Try
 
             Dim _search As String = ""
-            If txtFrom.Text = "" Then
-                _genFun.RunScript(Me, "ShowError('Warning','Please select from date');", False)
-                txtFrom.Focus()
-                Exit Sub
-            End If
             Dim FromDate As DateTime
-            If Not _genFun.ConvertToDate(txtFrom.Text, FromDate, "dd/MM/yyyy") Then
+            If txtFrom.Text = "" OrElse Not _genFun.ConvertToDate(txtFrom.Text, FromDate, "dd/MM/yyyy") Then
                 _genFun.RunScript(Me, "ShowError('Warning','Please select from date');", False)
                 txtFrom.Focus()
                 Exit Sub
